@@ -72,7 +72,7 @@ Public Class Form1
         mPass = Pass.Text
 
         FtpFile = FtpFile & "_" & mTeacher & FileKind
-        mfilename = "ftp://203.0.113.10/" & ToRemoteName(FtpFile)
+        mfilename = "ftp://" & ConfigurationManager.AppSettings("FtpServer") & "/" & ToRemoteName(FtpFile)
 
         If CheckItem.Text = "請選擇年度" Then
             MsgBox("請選擇年度")
