@@ -5,11 +5,11 @@
 Namespace My
 
     Partial Friend Class MyComputer
-        Private ReadOnly MonoNetwork As New MonoNetwork
+        Private ReadOnly UploadNetwork As New MonoNetwork
 
         Public Shadows ReadOnly Property Network As MonoNetwork
             Get
-                Return MonoNetwork
+                Return UploadNetwork
             End Get
         End Property
     End Class

@@ -56,8 +56,9 @@ Public Class Form1Tests
     Private Shared Function TempFile(name As String, bytes As Byte()) As String
         Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(folder)
-        File.WriteAllBytes(Path.Combine(folder, name), bytes)
-        Return Path.Combine(folder, name)
+        Dim chosen = Path.Combine(folder, name)
+        File.WriteAllBytes(chosen, bytes)
+        Return chosen
     End Function
 
     <Fact>
