@@ -15,12 +15,12 @@ Public Class Form1
             CheckItem.Text = "請選擇學期"
             Exit Sub
         End If
-        If Exam.Text = "請選擇考試別" Then
+        If Exam.Items.IndexOf(Exam.Text) < 0 Then
             CheckItem.Text = "請選擇考試別"
             Exit Sub
         End If
 
-        If Grade.Text = "請選擇年級" Then
+        If Grade.Items.IndexOf(Grade.Text) < 0 Then
             CheckItem.Text = "請選擇年級"
             Exit Sub
         End If
@@ -28,7 +28,7 @@ Public Class Form1
             CheckItem.Text = "請選擇科目"
             Exit Sub
         End If
-        If group.Text = "請選擇類組" Then
+        If group.Items.IndexOf(group.Text) < 0 Then
             CheckItem.Text = "請選擇類組"
             Exit Sub
         End If
@@ -42,8 +42,8 @@ Public Class Form1
 
         Dim Exam_2 As String
 
-        Exam_2 = "0" & Exam.SelectedIndex
-        FtpFile = Year.Text & Semester.Text & Exam_2 & "_class" & Grade.SelectedIndex + 1 & "_" & group.SelectedIndex & "_" & Academic.Text
+        Exam_2 = "0" & Exam.Items.IndexOf(Exam.Text)
+        FtpFile = Year.Text & Semester.Text & Exam_2 & "_class" & Grade.Items.IndexOf(Grade.Text) + 1 & "_" & group.Items.IndexOf(group.Text) & "_" & Academic.Text
 
 
     End Sub

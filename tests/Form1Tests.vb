@@ -18,6 +18,12 @@ Public Class Form1Tests
         CType(form.Controls(name), ComboBox).SelectedIndex = index
     End Sub
 
+    ' Types into the combo box's own text box, as a teacher does, without picking from its list.
+    Private Shared Sub TypeIn(form As Form, name As String, text As String)
+        Dim box = GetType(ComboBox).GetField("textbox_ctrl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        CType(box.GetValue(form.Controls(name)), TextBox).Text = text
+    End Sub
+
     ' 96 / 01 / 期末考 / 高一 / 國文 / 自然組
     Private Shared Sub ChooseAll(form As Form)
         Choose(form, "Year", 0)
@@ -133,18 +139,33 @@ Public Class Form1Tests
             Assert.Equal({"上傳成功: 960103_class1_2_國文_Wang.docx"}, Messages)
             Assert.Equal({1, 2, 3}, File.ReadAllBytes(Path.Combine(server.Folder, "960103_class1_2_國文_Wang.docx")))
             form.Close()
+            ' The same exam, grade and group typed rather than picked give the same name.
+            form = ShownForm()
+            Choose(form, "Year", 0)
+            Choose(form, "Semester", 0)
+            Choose(form, "Academic", 0)
+            TypeIn(form, "Exam", "期末考")
+            TypeIn(form, "Grade", "高一")
+            TypeIn(form, "group", "自然組")
+            Press(form, "ChooseFile", TempFile("paper.docx", {4, 5}))
+            Upload(form, "Wang", "CHANGE_ME_PASSWORD")
+            Assert.Equal("上傳成功: 960103_class1_2_國文_Wang.docx", Messages.Last())
+            Assert.Equal({4, 5}, File.ReadAllBytes(Path.Combine(server.Folder, "960103_class1_2_國文_Wang.docx")))
+            form.Close()
         End Using
     End Sub
 
     <Fact>
-    Public Sub WrongPasswordOrEmptyNameUploadsNothing()
+    Public Sub WrongPasswordEmptyNameOrUnlistedExamUploadsNothing()
         Using server As New FtpServer
             Dim form = ShownForm()
             ChooseAll(form)
             Press(form, "ChooseFile", TempFile("paper.docx", {1}))
             Upload(form, "Wang", "wrong")
             Upload(form, "", "CHANGE_ME_PASSWORD")
-            Assert.Equal({"請重新輸入: 密碼輸入錯誤", "請重新輸入: 請輸入出題老師姓名"}, Messages)
+            TypeIn(form, "Exam", "期中考")
+            Upload(form, "Wang", "CHANGE_ME_PASSWORD")
+            Assert.Equal({"請重新輸入: 密碼輸入錯誤", "請重新輸入: 請輸入出題老師姓名", "FileUp: 請選擇考試別"}, Messages)
             Assert.Empty(Directory.GetFiles(server.Folder))
             form.Close()
         End Using
