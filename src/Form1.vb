@@ -40,10 +40,10 @@ Public Class Form1
 
         CheckItem.Text = Year.Text & "學年度第" & Semester.Text & "學期" & Exam.Text & Grade.Text & Academic.Text & group.Text
 
-        Dim Exam_2 As String
+        Dim ExamCode As String
 
-        Exam_2 = "0" & Exam.Items.IndexOf(Exam.Text)
-        FtpFile = Year.Text & Semester.Text & Exam_2 & "_class" & Grade.Items.IndexOf(Grade.Text) + 1 & "_" & group.Items.IndexOf(group.Text) & "_" & Academic.Text
+        ExamCode = "0" & Exam.Items.IndexOf(Exam.Text)
+        FtpFile = Year.Text & Semester.Text & ExamCode & "_class" & Grade.Items.IndexOf(Grade.Text) + 1 & "_" & group.Items.IndexOf(group.Text) & "_" & Academic.Text
 
 
     End Sub
